@@ -1,0 +1,4 @@
+Partial Class frmMega
+    Inherits System.Windows.Forms.Form
+
+End Class
