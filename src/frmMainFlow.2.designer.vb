@@ -2,6 +2,8 @@ Partial Class frmMainFlow
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents tstMain As System.Windows.Forms.ToolStrip
+    Public Shared lstS As System.Windows.Forms.ListBox
+    Public Shared lblT As System.Windows.Forms.Label
     Friend WithEvents tstSalvar As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tstImprimirVolante As System.Windows.Forms.ToolStripButton

@@ -6,7 +6,7 @@ Partial Public Class frmMainFlow
 
 #Region "Methods From designer form - frmMain_Load, etc..."
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim arrParams() As String = System.Environment.GetCommandLineArgs
         Dim intItems As Integer = arrParams.Length

@@ -434,6 +434,8 @@ Partial Public Class frmMainFlow
     ''' These values are passed to the Win32 ShowWindow call. Max shares the value 11 with
     ''' ForceMinimize.
     ''' </summary>
+    Private Declare Function ShowWindow Lib "user32" (ByVal hWnd As IntPtr, ByVal nCmdShow As SW) As Boolean
+
     Enum SW As Integer
         Hide = 0
         Normal = 1

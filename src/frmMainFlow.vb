@@ -52,7 +52,7 @@ Partial Public Class frmMainFlow
     ''' Runs the result-grid refresh once per raised flag. The flag is cleared before the refresh,
     ''' so an activation raised while it runs will not repeat it.
     ''' </summary>
-    Private Sub frmMain_Activated(sender As Object, e As System.EventArgs)
+    Private Sub frmMain_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
 
         If processoResultado = True Then
             processoResultado = False
@@ -65,7 +65,7 @@ Partial Public Class frmMainFlow
     ''' Scales to the primary monitor's size, not the form's. Screens 1024 pixels wide or narrower
     ''' keep the designer layout untouched.
     ''' </summary>
-    Private Sub frmMainFlow_Resize(sender As Object, e As System.EventArgs)
+    Private Sub frmMainFlow_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
 
         Dim larg As Double
         Dim alt As Double

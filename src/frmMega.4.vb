@@ -749,4 +749,74 @@ Partial Public Class frmMega
     End Sub
     '*****************************************************************************************************************************************************
 
+    ''' <summary>
+    ''' Fills dgvResultado with draws intSeqInicial through intSeqFinal, both 1-based and inclusive.
+    ''' </summary>
+    Private Sub MostrarResultados()
+        Dim intI, intJ As Integer
+        Dim arrDezenas() As Integer
+        Dim strLinha, strData, strDezenas, strSorteio, strChar As String
+        If arrResultado.Length <= 0 Then
+            intSeqFinal = 0
+            intSeqInicial = 0
+        Else
+            For intI = intSeqInicial - 1 To intSeqFinal - 1
+                strLinha = CStr(arrResultado.GetValue(intI))
+                strSorteio = ""
+                For intJ = 0 To 3
+                    strChar = Trim(strLinha.Substring(intJ, 1))
+                    If strChar = "" Then
+                        Exit For
+                    End If
+                    strSorteio &= strChar
+                Next intJ
+                strDezenas = strLinha.Substring(intJ + 1, 18)
+                arrDezenas = New Integer() {Integer.Parse(strDezenas.Substring(0, 2)), Integer.Parse(strDezenas.Substring(3, 2)), Integer.Parse(strDezenas.Substring(6, 2)), Integer.Parse(strDezenas.Substring(9, 2)), Integer.Parse(strDezenas.Substring(12, 2)), Integer.Parse(strDezenas.Substring(15, 2))}
+                Array.Sort(arrDezenas)
+                strDezenas = String.Join(" ", Array.ConvertAll(arrDezenas, Function(d) Format(d, "0#")))
+                strData = strLinha.Substring(intJ + 19, 10)
+                dgvResultado.Rows.Add(strSorteio, strData, strDezenas)
+            Next intI
+            lblRes.Text = CStr(intSeqFinal)
+        End If
+    End Sub
+
+    'Sub que mostra todas as Mega-Senas geradas na ListBox (LstJogosCalculados).
+    Public Sub MostrarSenaFechada()
+        barThread = New System.Threading.Thread(AddressOf ThreadBarCalcularJogos)
+        barThread.Name = "ThreadBar"
+        fimBar = False
+        barThread.Start()
+
+        For i As Integer = 0 To arrCard.Count - 1
+            If fimBar = True Then
+                barThread.Abort()
+                LimparFrameMega()
+                MsgBox("Operação -Calculando Jogos- foi cancelada...")
+                Exit Sub
+            End If
+            Dim strX As String = arrCard.Item(i)
+            Me.lstJogosCalculados.Items.Add(strX.Substring(0, 2) & " - " & strX.Substring(2, 2) & " - " & strX.Substring(4, 2) & " - " & strX.Substring(6, 2) & " - " & strX.Substring(8, 2) & " - " & strX.Substring(10, 2))
+            totalJogos = lstJogosCalculados.Items.Count
+        Next
+
+        If totalJogos <= 0 Then
+            Me.lstJogosCalculados.Items.Add("Não foi possível criar jogos")
+            Me.lstJogosCalculados.Items.Add("para as Dezenas selecionadas")
+            Me.lstJogosCalculados.Items.Add("e o Critério escolhido.")
+        End If
+
+        barThread.Abort()
+        Cursor.Current = Cursors.Default
+        Me.lblTotal.Text = CStr(arrCard.Count)
+    End Sub
+
+    Private Sub frmMega_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+
+    End Sub
+
+    Private Sub btnAjuda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAjuda.Click
+        frmAjuda.Show()
+    End Sub
+
 End Class

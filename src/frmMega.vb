@@ -481,16 +481,12 @@ Partial Public Class frmMega
         btnCalcular.Focus()
     End Sub
 
-    Private Sub rdQuina_CheckedChanged(sender As System.Object, e As System.EventArgs)
-        If rdQuina.Checked = True Then
-
-        End If
+    Private Sub rdQuina_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdQuina.CheckedChanged
+        LimparAoMudarCriterio()
     End Sub
 
-    Private Sub rdSena_CheckedChanged(sender As System.Object, e As System.EventArgs)
-        If rdSena.Checked = True Then
-
-        End If
+    Private Sub rdSena_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rdSena.CheckedChanged
+        LimparAoMudarCriterio()
     End Sub
     ''' <summary>
     ''' Stores a six-number ticket as one string of two-digit numbers, for example "010512233344".

@@ -311,7 +311,7 @@ Public Class frmPrognosticoNew
             ' it after this form closes.
             frmChart.Close()
             Me.Close()
-            frmMain.PreencherDezenasFromPrognostico()
+            frmMainFlow.PreencherDezenasFromPrognostico()
         End If
 
     End Sub
