@@ -111,6 +111,10 @@ Module ModuleQuina
     Public strSerialStandard As String = "QM12345678"
     Public strNumInstalacaoStandard As String = "123456"
     Public fimBar As Boolean
+    ''' <summary>
+    ''' Set by FecharBar while it waits: the progress form's timer then closes the form.
+    ''' </summary>
+    Public fimTrabalho As Boolean
     Public barThread As System.Threading.Thread
     Public barThreadR As System.Threading.Thread
     Public barThreadJoin As System.Threading.Thread
@@ -1458,6 +1462,15 @@ Module ModuleQuina
     ''' Overwrites ntuthor.dll in application data with both values encoded by CriptografarNumero.
     ''' The stream is opened outside the Try, so a create failure reaches the caller.
     ''' </summary>
+    ''' <summary>
+    ''' Ends a progress thread (frmBar, frmBarR or frmBarJoin shown with ShowDialog): its form closes
+    ''' itself at the next tick of its timer, and this waits for the thread to end.
+    ''' </summary>
+    Public Sub FecharBar(barra As System.Threading.Thread)
+        fimTrabalho = True
+        barra.Join()
+        fimTrabalho = False
+    End Sub
     Public Function WriteNTUthorDll(strNumeroInstalacao As String, strCliques As String) As Boolean
         Dim strNumeroInstalacaoBytes As String = CriptografarNumero(strNumeroInstalacao)
         Dim strCliquesBytes As String = CriptografarNumero(strCliques)

@@ -14,6 +14,7 @@ Public Class frmBar
     End Sub
 
     Private Sub timerB_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerB.Tick
+        If fimTrabalho Then Close()
 
         Try
             lblTotalJogos.Text = totalJogos

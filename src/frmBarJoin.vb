@@ -17,6 +17,7 @@ Public Class frmBarJoin
     End Sub
 
     Private Sub timerB_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerB.Tick
+        If fimTrabalho Then Close()
         pB.Step = 20
 
         Try

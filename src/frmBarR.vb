@@ -16,6 +16,7 @@ Public Class frmBarR
     ''' Fires every 500 ms, so shown counts may lag by half a second.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        If fimTrabalho Then Close()
         ' The counter must stay within the bar's Minimum and Maximum, or setting Value throws.
         pBarR.Value = intCountCardTemp
         lblQuadra.Text = intQuadra

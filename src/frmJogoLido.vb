@@ -468,7 +468,7 @@ Public Class frmJogoLido
                 ' turns True the loop stops, and the labels and the grid stay as they were cleared
                 ' above.
                 If fimBar = True Then
-                    barThreadR.Abort()
+                    FecharBar(barThreadR)
                     Exit Sub
                 End If
             Next
@@ -480,7 +480,7 @@ Public Class frmJogoLido
             txtAcerto.Visible = False 'em tempo de execução ele já está setado visible.
             dvwAcerto.Visible = True
             MostrarAcertosParaQuina()
-            barThreadR.Abort() 'fecha o thread de progresso...
+            FecharBar(barThreadR) 'fecha o thread de progresso...
 
 
         End If

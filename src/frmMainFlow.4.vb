@@ -638,7 +638,7 @@ EndTestSub:
             If fimBar = True Then
                 ' Stopping mid-run skips the totals, the grid and the reset of cliqueComparar
                 ' below.
-                barThreadR.Abort()
+                FecharBar(barThreadR)
                 Exit Sub
             End If
 
@@ -654,7 +654,7 @@ EndTestSub:
         txtAcerto.Visible = False
         dvwAcerto.Visible = True
         MostrarAcertosParaQuina()
-        ModuleQuina.barThreadR.Abort()
+        FecharBar(ModuleQuina.barThreadR)
         btnCompara.Enabled = False
 
         ' cliqueComparar returns to False only on this path, after the results are shown.
@@ -727,7 +727,7 @@ EndTestSub:
             ' manda cada super 6 para funcao de comparacao com todos os sorteios
 
             If fimBar = True Then
-                barThreadR.Abort()
+                FecharBar(barThreadR)
                 Exit Sub
             End If
 
@@ -743,7 +743,7 @@ EndTestSub:
         txtAcerto.Visible = False
         dvwAcerto.Visible = True
         MostrarAcertosParaSena()
-        ModuleQuina.barThreadR.Abort()
+        FecharBar(ModuleQuina.barThreadR)
         btnCompara.Enabled = False
 
         cliqueComparar = False

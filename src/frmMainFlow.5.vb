@@ -283,7 +283,6 @@ Partial Public Class frmMainFlow
 #Region " private sub ou Functions "
 
     Private Sub ThreadBarCalcularJogos()
-        If barThread Is Currentthread Then barThread.Join()
         ' ShowDialog blocks the calling thread until the bar form is closed.
         frmBar.ShowDialog()
     End Sub

@@ -119,7 +119,7 @@ Partial Public Class frmMainFlow
             ' fimBar is checked before every line. When it is set, the listing stops, the totals
             ' below are not updated and the user sees the cancel message.
             If fimBar Then
-                barThread.Abort()
+                FecharBar(barThread)
                 LimparFrameMega()
                 Dim msg As String = "Operação -Calculando Jogos- foi cancelada..."
 
@@ -148,7 +148,7 @@ Partial Public Class frmMainFlow
             lstJogosCalculados.Items.Add("e o Critério escolhido.")
         End If
 
-        barThread.Abort()
+        FecharBar(barThread)
         Cursor.Current = Cursors.Default
 
         ' The count is stored as label text and parsed back below, so the cost is based on what
@@ -191,7 +191,7 @@ Partial Public Class frmMainFlow
         For i = 0 To arrCard.Count - 1
 
             If fimBar Then
-                barThread.Abort()
+                FecharBar(barThread)
                 LimparFrameMega()
                 Dim msg As String = "Operação -Calculando Jogos- foi cancelada..."
                 MsgBox(msg)
@@ -217,7 +217,7 @@ Partial Public Class frmMainFlow
             lstJogosCalculados.Items.Add("e o Critério escolhido.")
         End If
 
-        barThread.Abort()
+        FecharBar(barThread)
         Cursor.Current = Cursors.Default
 
         lblTotal.Text = arrCard.Count

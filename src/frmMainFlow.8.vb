@@ -505,7 +505,7 @@ Partial Public Class frmMainFlow
         End If
 
         'Fechar a Thread da Barra de Progresso
-        barThread.Abort()
+        FecharBar(barThread)
         Cursor.Current = Cursors.Default
 
         'Mostrar o numero total de Jogos

@@ -15,7 +15,7 @@ Public Class frmQuinaFechada
         ' checked per game, so a cancelled progress bar closes the form before anything else runs.
         For Z As Integer = 0 To arrCard.Count - 1 Step 1
             If (fimBar = True) Then
-                barThread.Abort()
+                FecharBar(barThread)
                 MsgBox("Operação -Calculando Jogos- foi cancelada...")
                 Me.Close()
                 Exit Sub
@@ -30,7 +30,7 @@ Public Class frmQuinaFechada
             lstQuinaFechada.Items.Add(strUI)
             totalJogos = lstQuinaFechada.Items.Count
         Next Z
-        barThread.Abort()
+        FecharBar(barThread)
 
         If arrCard.Count <= 0 Then
             lstQuinaFechada.Items.Add("Não foi possível criar jogos")
@@ -152,7 +152,7 @@ Public Class frmQuinaFechada
 
             If arrQuinaFechada.Count = 0 Then Exit While 'Zerou Quinas
             If fimBar = True Then
-                barThreadJoin.Abort()
+                FecharBar(barThreadJoin)
                 Exit Sub
             End If
 
@@ -169,7 +169,7 @@ Public Class frmQuinaFechada
             lstJoinSena.Items.Add(strUI)
             lblJoin.Text = lstJoinSena.Items.Count
         Next Z
-        barThreadJoin.Abort()
+        FecharBar(barThreadJoin)
         ' arrQuinaFechada is empty at this point, so appending restores the original quinas in
         ' their original order.
         For Z As Integer = 0 To arrAux.Count - 1
