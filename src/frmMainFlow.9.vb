@@ -114,14 +114,14 @@ Partial Public Class frmMainFlow
             For j As Integer = 0 To arrNotJoin.Count - 1
                 dezNot = arrNotJoin(j).ToString
                 novaDez = GetUmaDezenaDiferente(stringTotal, dezNot)
-                If novaDez.Length = 0 Then
+                If novaDez.Length = 0 AndAlso Not arrPosicoesDeletar.Contains(j) Then
                     arrPosicoesDeletar.Add(j)
                 Else
                 End If
             Next
         Next
-        ' Positions are sorted in descending order so that each RemoveAt leaves the lower
-        ' positions still to be removed unshifted.
+        ' Each position is listed once, however many games match it, and sorted in descending
+        ' order so that each RemoveAt leaves the lower positions still to be removed unshifted.
         arrPosicoesDeletar.Sort(myReverser)
         For i As Integer = 0 To arrPosicoesDeletar.Count - 1
             adicionar = Convert.ToInt32(arrPosicoesDeletar(i))
