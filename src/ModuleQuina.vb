@@ -1590,7 +1590,7 @@ Module ModuleQuina
                         strNomeArquivo = strNomeArquivo.Substring(0, 17) & "(" & myCount & ")"
                         FileName = Path.Combine(x, strNomeArquivo & ".qna")
                     Else
-                        myNumberContador = strNomeArquivo.Substring(17, strNomeArquivo.Length - 1 - 17)
+                        myNumberContador = strNomeArquivo.Substring(18, strNomeArquivo.Length - 1 - 18)
                         myCount = Convert.ToInt32(myNumberContador)
                         myCount += 1
                         strNomeArquivo = strNomeArquivo.Substring(0, 17) & "(" & myCount & ")"
@@ -1615,7 +1615,7 @@ Module ModuleQuina
             Dim strVolante As String
             Try
                 For intLoop As Integer = 0 To lstJogosCalculados.SelectedItems.Count - 1
-                    strVolante = lstJogosCalculados.Items.Item(intLoop).ToString()
+                    strVolante = lstJogosCalculados.SelectedItems.Item(intLoop).ToString()
                     sWriter.WriteLine(strVolante)
                 Next
             Catch ex As Exception

@@ -344,7 +344,7 @@ Partial Public Class frmMainFlow
     End Sub
 
 
-    Private Sub mnuAbrirJogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbrirJogo.Click, tstAbrirJogo.Click
+    Private Sub mnuAbrirJogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbrirJogo.Click, tstAbrirJogo.Click, tstAbrir.Click
         ''' Por padrão, o programa abre na pasta "Meus Jogos" do diretório de instalação
         Dim caminho As String = Application.StartupPath
         caminho &= "\Meus Jogos"
