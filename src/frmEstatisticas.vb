@@ -93,7 +93,7 @@ Public Class frmEstatisticas
 
         ' Array.Clear counts a multi-dimensional array's cells in row-major order. Both arrays
         ' must be reset before MostrarResultados, which adds one to them for each draw.
-        Array.Clear(arrCriterio, 0, 16)
+        Array.Clear(arrCriterio, 0, arrCriterio.Length)
         Array.Clear(arrParImpar, 0, 36)
 
         ' The order matters. MostrarResultados fills arrCriterio and arrParImpar,
@@ -114,9 +114,11 @@ Public Class frmEstatisticas
 
     ''' <summary>
     ''' Layout adapts only on screens at least 1024 wide, and 800x600 also returns at once. Font
-    ''' size follows screen width: 8.25 up to 1024, 10 below 1400, and 12 from 1400.
+    ''' size follows screen width: 8.25 up to 1024, 10 below 1400, and 12 from 1400. A Resize
+    ''' before Load has made the grids' columns (inside InitializeComponent) does nothing.
     ''' </summary>
     Private Sub frmEstatisticas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        If dgvResultado.ColumnCount < 5 Then Exit Sub
         Dim mWidth As Integer = 950
         Dim mHeight As Integer = 560
         MaximumSize = SystemInformation.PrimaryMonitorSize
@@ -898,7 +900,7 @@ Public Class frmEstatisticas
 
         Array.Clear(arrDezMaisSairam, 0, 60)
         Array.Clear(arrDezMaisSairamSort, 0, 60)
-        Array.Clear(arrCriterio, 0, 36)
+        Array.Clear(arrCriterio, 0, arrCriterio.Length)
 
         intSeqInicial = iSeqInicial
         intSeqFinal = iSeqFinal
@@ -1162,7 +1164,7 @@ Public Class frmEstatisticas
     Private Sub AddDuplaMaisSairam(ByVal arrIntR As Array)
         Array.Sort(arrIntR)
         indexZero = 0
-        Dim iUltimo As Integer = 2
+        Dim iUltimo As Integer = 3
         For iDez As Integer = indexZero To iUltimo
             Dim iDez1 As Integer = Convert.ToInt32(arrIntR.GetValue(indexZero))
             indexUm = indexZero + 1
