@@ -270,11 +270,11 @@ Public Class frmJogoLido
         Dim blCancel As Boolean = False
         Dim intTotPaginas As Integer
 
-        ' Twelve games per slip page, rounded up: 24 games give 2 pages, 25 give 3.
-        If arrCard.Count Mod 12 = 0 Then
-            intTotPaginas = Convert.ToInt32(arrCard.Count \ 12)
+        ' Eight games per slip page, rounded up: 16 games give 2 pages, 17 give 3.
+        If arrCard.Count Mod 8 = 0 Then
+            intTotPaginas = Convert.ToInt32(arrCard.Count \ 8)
         Else
-            intTotPaginas = arrCard.Count \ 12 + 1
+            intTotPaginas = arrCard.Count \ 8 + 1
         End If
 
         frmPrinter.PrintDocumentVolanteQuina.PrinterSettings.FromPage = 1

@@ -24,13 +24,13 @@ Partial Public Class frmMainFlow
         Dim blnCancelado As Boolean = False
         Dim intMaior As Integer
 
-        ' Page count is the ceiling of cards over 12, one page per 12 slips. For example, 24 cards
-        ' give 2 pages and 25 give 3. The "/" here yields a Double, which is exact only because
+        ' Page count is the ceiling of cards over 8, one page per 4 slips of 2 cards. For example, 16
+        ' cards give 2 pages and 17 give 3. The "/" here yields a Double, which is exact only because
         ' the Mod test has already shown the count divides evenly.
-        If arrCard.Count Mod 12 = 0 Then
-            intMaior = arrCard.Count / 12
+        If arrCard.Count Mod 8 = 0 Then
+            intMaior = arrCard.Count / 8
         Else
-            intMaior = (arrCard.Count \ 12) + 1
+            intMaior = (arrCard.Count \ 8) + 1
         End If
 
         objPrint.PrintDocumentVolanteQuina.PrinterSettings.FromPage = 1

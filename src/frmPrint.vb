@@ -326,8 +326,10 @@ Public Class frmPrint
             End Select
             intCountCard = intCountCard + 1
         Loop
-        ' Every card has been printed.
+        ' Every card has been printed. The next print starts again from the first card and page.
         e.HasMorePages = False
+        intCountCard = intCountCardInicial
+        nPag = 1
     End Sub
 
     ''' <summary>
@@ -1155,7 +1157,7 @@ Public Class frmPrint
         pageNumber = pageNumber + 1
 
         'Caso alcance o limite de página ele cancela e sai
-        If PrintDocumentVolanteMega.PrinterSettings.ToPage >= 1 And pageNumber > PrintDocumentVolanteMega.PrinterSettings.ToPage Then
+        If PrintDocumentVolanteQuina.PrinterSettings.ToPage >= 1 And pageNumber > PrintDocumentVolanteQuina.PrinterSettings.ToPage Then
             e.HasMorePages = False
             myBrush.Dispose()
             myPen.Dispose()
