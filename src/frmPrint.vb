@@ -215,6 +215,9 @@ Public Class frmPrint
     ''' new pages until arrCard is used up.
     ''' </summary>
     Private Sub PrintDocumentList_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentList.PrintPage
+        ' Under Mono, text on a printer page ignores the page unit (hundredths of an inch) and lands in
+        ' points: all is drawn in points scaled by 0.72, set anew on each page (Mono reuses the Graphics).
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
         Dim s As String
         Dim dezenas As String
         Dim charactersOnPage As Integer
@@ -908,6 +911,9 @@ Public Class frmPrint
     ''' per grid, so a sheet uses up to 8 cards. Card strings need at least 10 characters.
     ''' </summary>
     Private Sub PrintDocumentVolanteQuina_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentVolanteQuina.PrintPage
+        ' Under Mono, text on a printer page ignores the page unit (hundredths of an inch) and lands in
+        ' points: all is drawn in points scaled by 0.72, set anew on each page (Mono reuses the Graphics).
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
         Dim dblyInicial As Single = 0
         Dim myBrush As New SolidBrush(Color.Black)
         Dim myPen As New Pen(Color.Black)
