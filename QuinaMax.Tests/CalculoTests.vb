@@ -105,8 +105,8 @@ Public Class CalculoTests
     <Fact>
     Sub CancelarNaBarraParaOCalculo()
         Dim f = AbrirJanelaPrincipal()
-        Marcar(f, Enumerable.Range(1, 30).ToArray())
-        ' 142506 bets: the bar's Cancel is clicked on its own thread while the list fills.
+        Marcar(f, Enumerable.Range(1, 38).ToArray())
+        ' 501942 bets: the bar's Cancel is clicked on its own thread while the list fills.
         Dim cancelar As New Threading.Thread(Sub()
                                                  Dim barra As frmBar = Nothing
                                                  Do While barra Is Nothing OrElse Not barra.IsHandleCreated

@@ -114,11 +114,14 @@ Partial Public Class frmMainFlow
         Dim interador As String
         Dim itemJogo As String
 
+        ' Under Mono each Add lays out and repaints the whole list unless updates are suspended.
+        lstJogosCalculados.BeginUpdate()
         For i = 0 To arrCard.Count - 1
 
             ' fimBar is checked before every line. When it is set, the listing stops, the totals
             ' below are not updated and the user sees the cancel message.
             If fimBar Then
+                lstJogosCalculados.EndUpdate()
                 FecharBar(barThread)
                 LimparFrameMega()
                 Dim msg As String = "Operação -Calculando Jogos- foi cancelada..."
@@ -139,6 +142,7 @@ Partial Public Class frmMainFlow
             totalJogos = lstJogosCalculados.Items.Count
 
         Next
+        lstJogosCalculados.EndUpdate()
 
         ' totalJogos is only assigned inside the loop, so with an empty arrCard this test sees its
         ' earlier value.
