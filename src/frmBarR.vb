@@ -19,8 +19,9 @@ Public Class frmBarR
         If fimTrabalho Then Close()
         ' The counter must stay within the bar's Minimum and Maximum, or setting Value throws.
         pBarR.Value = intCountCardTemp
-        lblQuadra.Text = intQuadra
-        lblQuina.Text = intQuina
-        lblSena.Text = intSena
+        ' MatchQuinaQuina counts 5, 4 and 3 hits; the labels sit beside Quina, Quadra and Terno.
+        lblSena.Text = intQuina
+        lblQuina.Text = intQuadra
+        lblQuadra.Text = intTerno
     End Sub
 End Class

@@ -84,12 +84,15 @@ Partial Public Class frmMainFlow
     End Sub
 
     Private Sub dvwAcerto_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dvwAcerto.SelectionChanged
-
+        ' While the grid fills, its first row selects itself before its cells hold values.
+        If dvwAcerto.SelectedRows.Count = 0 OrElse dvwAcerto.SelectedRows(0).Cells(2).Value Is Nothing Then Exit Sub
+        lstJogosCalculados.ClearSelected()
+        SelAcertos_em_LstJogos(CStr(dvwAcerto.SelectedRows(0).Cells(2).Value))
     End Sub
 
     ''' <summary>
-    ''' strDezenas must hold six two-digit numbers, each followed by one separator character, as in
-    ''' "01-02-03-04-05-06". Shorter text makes Substring throw ArgumentOutOfRangeException.
+    ''' strDezenas must hold five two-digit numbers, one separator character between them, as in
+    ''' the grid's "01 02 03 04 05". Shorter text makes Substring throw ArgumentOutOfRangeException.
     ''' </summary>
     Private Sub SelAcertos_em_LstJogos(ByVal strDezenas As String)
 
@@ -98,33 +101,31 @@ Partial Public Class frmMainFlow
         Dim strDezDois As String
         Dim strDezTres As String
         Dim strDezQuatro As String
-        Dim strDezCinco As String
 
         strDezZero = strDezenas.Substring(0, 2)
         strDezUm = strDezenas.Substring(3, 2)
         strDezDois = strDezenas.Substring(6, 2)
         strDezTres = strDezenas.Substring(9, 2)
         strDezQuatro = strDezenas.Substring(12, 2)
-        strDezCinco = strDezenas.Substring(15, 2)
 
         'Encontrar a dezena nos jogos calculados
-        Call MatchDezenas_em_JogosCalculados(strDezZero, strDezUm, strDezDois, strDezTres, strDezQuatro, strDezCinco)
+        Call MatchDezenas_em_JogosCalculados(strDezZero, strDezUm, strDezDois, strDezTres, strDezQuatro)
 
         Cursor.Current = Cursors.Default
 
     End Sub
 
     ''' <summary>
-    ''' Counts how many of the six given numbers appear in each game of arrCard. It then selects the
+    ''' Counts how many of the five given numbers appear in each game of arrCard. It then selects the
     ''' matching rows in lstJogosCalculados by the same index, so the list must have been filled
-    ''' from arrCard in the same order. rdAterno selects games with 4 or more hits, rdAquadra 5 or
-    ''' more, and rdAQuina exactly 6.
+    ''' from arrCard in the same order. rdAterno selects games with 3 or more hits, rdAquadra 4 or
+    ''' more, and rdAQuina exactly 5.
     ''' </summary>
-    Public Sub MatchDezenas_em_JogosCalculados(ByVal dezZero As String, ByVal dezUm As String, ByVal dezDois As String, ByVal dezTres As String, ByVal dezQuatro As String, ByVal dezCinco As String)
+    Public Sub MatchDezenas_em_JogosCalculados(ByVal dezZero As String, ByVal dezUm As String, ByVal dezDois As String, ByVal dezTres As String, ByVal dezQuatro As String)
 
-        Dim L_0_6 As New ArrayList '==6
-        Dim L_0_6_2 As New ArrayList '>=5
-        Dim L_0_6_3 As New ArrayList '>=4
+        Dim L_0_6 As New ArrayList '==5
+        Dim L_0_6_2 As New ArrayList '>=4
+        Dim L_0_6_3 As New ArrayList '>=3
 
         Dim i As Integer
         Dim strJogo As String
@@ -152,19 +153,19 @@ Partial Public Class frmMainFlow
             intMatch = 0
 
             'Verificar que o jogo é uma Quadra, Quina ou Superior (Sena)
-            If strJogo.Length >= 12 Then
+            If strJogo.Length >= 10 Then
             Else
-                ' A game shorter than 12 characters ends the method here, with no row selected,
+                ' A game shorter than 10 characters ends the method here, with no row selected,
                 ' even if earlier games matched.
                 Exit Sub
             End If
 
             'Preparar o jogo SEM REPETIÇÔES de dezenas
             strJogoPreparado = String.Empty
-            For j = 0 To 10 Step 2
+            For j = 0 To 8 Step 2
                 ' The "-" after each pair keeps a two-digit search from matching across two
                 ' numbers. Without it, "1203" would contain "20" even though neither number is 20.
-                ' Example result: "010203040506" becomes "01-02-03-04-05-06-".
+                ' Example result: "0102030405" becomes "01-02-03-04-05-".
                 strJogoPreparado += strJogo.Substring(j, 2) & "-"
             Next j
 
@@ -189,20 +190,16 @@ Partial Public Class frmMainFlow
             If intIndexOf > 0 Then
                 intMatch = intMatch + 1
             End If
-            intIndexOf = InStr(strJogoPreparado, dezCinco, CompareMethod.Binary)
-            If intIndexOf > 0 Then
-                intMatch = intMatch + 1
-            End If
 
-            If intMatch = 6 Then
+            If intMatch = 5 Then
                 L_0_6.Add(i)
             End If
 
-            If intMatch >= 5 Then
+            If intMatch >= 4 Then
                 L_0_6_2.Add(i)
             End If
 
-            If intMatch >= 4 Then
+            If intMatch >= 3 Then
                 L_0_6_3.Add(i)
             End If
         Next
