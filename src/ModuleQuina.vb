@@ -1459,10 +1459,6 @@ Module ModuleQuina
         Return strNumeroEncrypted
     End Function
     ''' <summary>
-    ''' Overwrites ntuthor.dll in application data with both values encoded by CriptografarNumero.
-    ''' The stream is opened outside the Try, so a create failure reaches the caller.
-    ''' </summary>
-    ''' <summary>
     ''' Ends a progress thread (frmBar, frmBarR or frmBarJoin shown with ShowDialog): its form closes
     ''' itself at the next tick of its timer, and this waits for the thread to end.
     ''' </summary>
@@ -1471,6 +1467,10 @@ Module ModuleQuina
         barra.Join()
         fimTrabalho = False
     End Sub
+    ''' <summary>
+    ''' Overwrites ntuthor.dll in application data with both values encoded by CriptografarNumero.
+    ''' The stream is opened outside the Try, so a create failure reaches the caller.
+    ''' </summary>
     Public Function WriteNTUthorDll(strNumeroInstalacao As String, strCliques As String) As Boolean
         Dim strNumeroInstalacaoBytes As String = CriptografarNumero(strNumeroInstalacao)
         Dim strCliquesBytes As String = CriptografarNumero(strCliques)
