@@ -371,7 +371,7 @@ Public Class frmEditar
         indexGridResultado = dgvResultado.CurrentRow.Index
 
         lblSorteio.Text = String.Empty
-        If dgvResultado.Rows(currentRowIndex).Cells(0) IsNot Nothing Then lblSorteio.Text = dgvResultado.Rows(currentRowIndex).Cells(0).Value.ToString
+        If dgvResultado.Rows(currentRowIndex).Cells(0).Value IsNot Nothing Then lblSorteio.Text = dgvResultado.Rows(currentRowIndex).Cells(0).Value.ToString
         txtDia.Text = String.Empty
         If dgvResultado.Rows(currentRowIndex).Cells(1) IsNot Nothing Then txtDia.Text = dgvResultado.Rows(currentRowIndex).Cells(1).FormattedValue
 
@@ -492,12 +492,12 @@ Public Class frmEditar
             cliqueSalvar = False
 
         ElseIf novoSorteio Then
-            ' The new row goes both to this grid and to frmMain.dgvResultado, so the main window
+            ' The new row goes both to this grid and to frmMainFlow.dgvResultado, so the main window
             ' shows it without reloading the file.
             dgvResultado.Rows.Add(lblSorteio.Text, txtDia.Text, strSaidaCorrigida)
             Dim nQtdeRegistros As Integer = dgvResultado.Rows.Count
 
-            frmMain.dgvResultado.Rows.Add(lblSorteio.Text, txtDia.Text, strSaidaCorrigida)
+            frmMainFlow.dgvResultado.Rows.Add(lblSorteio.Text, txtDia.Text, strSaidaCorrigida)
 
             'Repasse as informacoes para o objeto (rchResultado)
             rchResultado.Text = ""

@@ -290,6 +290,7 @@ Partial Public Class frmMainFlow
         resOrganizar = OrganizarResultados()
         If resOrganizar = False Then Exit Sub
         ObterSeqInicialFinalNew()
+        dgvResultado.Rows.Clear()
         MostrarResultados()
     End Sub
 
