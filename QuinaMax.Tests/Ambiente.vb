@@ -63,6 +63,14 @@ Module Ambiente
         Next
     End Sub
 
+    ''' <summary>Opens the main window, marks numeros and clicks Calcular Jogos, closing its messages.</summary>
+    Public Function Calcular(ParamArray numeros As Integer()) As frmMainFlow
+        Dim f = AbrirJanelaPrincipal()
+        Marcar(f, numeros)
+        ComMensagens(Sub() f.btnCalcular.PerformClick())
+        Return f
+    End Function
+
     ''' <summary>
     ''' Runs acao and closes every message box it opens with the given button; returns their texts.
     ''' </summary>

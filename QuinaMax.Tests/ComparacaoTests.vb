@@ -17,13 +17,6 @@ Public Class ComparacaoTests
         FecharJanelaPrincipal()
     End Sub
 
-    Private Shared Function Calcular() As frmMainFlow
-        Dim f = AbrirJanelaPrincipal()
-        Marcar(f, 1, 2, 3, 4, 5, 6, 7)
-        ComMensagens(Sub() f.btnCalcular.PerformClick())
-        Return f
-    End Function
-
     Private Shared Function Linhas(f As frmMainFlow) As String()
         Return f.dvwAcerto.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value & " " & r.Cells(1).Value & " " & r.Cells(2).Value)).ToArray()
     End Function
@@ -34,7 +27,7 @@ Public Class ComparacaoTests
 
     <Fact>
     Sub CompararContaAcertosEMostraOsSorteiosPorTipo()
-        Dim f = Calcular()
+        Dim f = Calcular(1, 2, 3, 4, 5, 6, 7)
         Dim textos = ComMensagens(Sub() f.btnCompara.PerformClick())
 
         ' Draw 3001 (01-05): 1 bet without 06 and 07 hits 5, 10 with one of them hit 4, 10 with both
@@ -57,7 +50,7 @@ Public Class ComparacaoTests
 
     <Fact>
     Sub LinhaSelecionadaMarcaOsJogosQueAcertaram()
-        Dim f = Calcular()
+        Dim f = Calcular(1, 2, 3, 4, 5, 6, 7)
         ComMensagens(Sub() f.btnCompara.PerformClick())
         f.rdAquadra.Checked = True
         Assert.Empty(Marcados())
@@ -94,7 +87,7 @@ Public Class ComparacaoTests
     <Fact>
     Sub MenosDe3001SorteiosNaoCompara()
         EscreverResultados(3000, sorteios)
-        Dim f = Calcular()
+        Dim f = Calcular(1, 2, 3, 4, 5, 6, 7)
         Dim textos = ComMensagens(Sub() f.btnCompara.PerformClick())
 
         Assert.Equal(1, textos.Count)

@@ -68,13 +68,6 @@ Public Class ImpressaoTests
         Assert.Equivalent(Calculados().Take(8), Jogos(pdf), strict:=True)
     End Sub
 
-    Private Function Calcular(ParamArray numeros As Integer()) As frmMainFlow
-        Dim f = AbrirJanelaPrincipal()
-        Marcar(f, numeros)
-        ComMensagens(Sub() f.btnCalcular.PerformClick())
-        Return f
-    End Function
-
     ''' <summary>
     ''' Runs a print, accepting the page setup or print dialog it shows (its OK button, after choosing
     ''' pages 1 to ate when given), and returns the PDF cups-pdf writes for it once the queue is

@@ -20,13 +20,6 @@ Public Class JogosSalvosTests
         FecharJanelaPrincipal()
     End Sub
 
-    Private Function Calcular(ParamArray numeros As Integer()) As frmMainFlow
-        Dim f = AbrirJanelaPrincipal()
-        Marcar(f, numeros)
-        ComMensagens(Sub() f.btnCalcular.PerformClick())
-        Return f
-    End Function
-
     ''' <summary>
     ''' Clicks botao as the user does: types arquivo in the file dialog and accepts it, then runs acao
     ''' on the frmJogoLido that opens and closes it.
