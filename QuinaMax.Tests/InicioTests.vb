@@ -33,6 +33,20 @@ Public Class InicioTests
     End Sub
 
     <Fact>
+    Sub ResultadosComFinsDeLinhaDoWindowsCarregam()
+        EscreverResultados(3101)
+        Dim arquivo = Path.Combine(PastaApp, "QuinaResultado.txt")
+        File.WriteAllText(arquivo, File.ReadAllText(arquivo).Replace(vbLf, vbCrLf) & vbCrLf)
+        Dim f As frmMainFlow = Nothing
+
+        Dim mensagens = ComMensagens(Sub() f = AbrirJanelaPrincipal())
+
+        Assert.Empty(mensagens)
+        Assert.Equal(3101, f.dgvResultado.Rows.Count)
+        Assert.Equal("3101", CStr(f.dgvResultado.Rows(3100).Cells(0).Value))
+    End Sub
+
+    <Fact>
     Sub TesteEsgotadoDesativaCriterios()
         intCliquesPermitidos = -1
         Dim f = AbrirJanelaPrincipal()

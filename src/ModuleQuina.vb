@@ -787,7 +787,8 @@ Module ModuleQuina
         Return "0"
     End Function
     ''' <summary>
-    ''' Trims each line, drops blank ones and sorts the rest by the numeric draw number at the start
+    ''' Trims each line (spaces, and the CR Mono's RichTextBox leaves on a last line ended by
+    ''' CRLF), drops blank ones and sorts the rest by the numeric draw number at the start
     ''' of the line, so draw 10 follows draw 9 rather than draw 1. Each record must be 27 to 30
     ''' characters after trimming. arrResultado is replaced only at the end, so on any False return
     ''' it keeps its previous contents.
@@ -799,7 +800,7 @@ Module ModuleQuina
         Dim arrResultadoTemp As String()
         For strindex As Integer = 0 To arrResultado.Length - 1
             Dim strPrognostico As String = arrResultado.GetValue(strindex)
-            strPrognostico = Trim(strPrognostico)
+            strPrognostico = Trim(strPrognostico).TrimEnd(ControlChars.Cr)
             If strPrognostico = "" Then
             Else
                 If strPrognostico.Length < 27 Or strPrognostico.Length > 30 Then
