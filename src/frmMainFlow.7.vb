@@ -243,7 +243,7 @@ Partial Public Class frmMainFlow
     Private Sub mnuTutorial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTutorial.Click
 
         ' The relative help path is resolved from the process's current directory.
-        Help.ShowHelp(TextBox1, "ajuda/quinamax.chm")
+        Help.ShowHelp(TextBox1, "ajuda/quinaMax.chm")
 
     End Sub
 
