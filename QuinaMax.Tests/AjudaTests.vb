@@ -27,18 +27,18 @@ Public Class AjudaTests
         f.tstEstatistica.PerformClick()
         Application.DoEvents()
 
-        Dim mensagens = ComMensagens(Sub()
-                                         f.tstAjuda.PerformClick()
-                                         f.mnuTutorial.PerformClick()
-                                         f.btnCriterio.PerformClick()
-                                         Global.QuinaMax.My.MyProject.Forms.frmEstatisticas.btnSobre.PerformClick()
-                                     End Sub)
-        Dim caminhos As String() = {}
-        For espera As Integer = 1 To 50
-            caminhos = File.ReadAllLines(registro)
-            If caminhos.Length >= 4 Then Exit For
-            Threading.Thread.Sleep(100)
+        Dim cliques As Action() = {AddressOf f.tstAjuda.PerformClick, AddressOf f.mnuTutorial.PerformClick, AddressOf f.btnCriterio.PerformClick,
+                                   AddressOf Global.QuinaMax.My.MyProject.Forms.frmEstatisticas.btnSobre.PerformClick}
+        Dim mensagens As New List(Of String)
+        For i As Integer = 0 To cliques.Length - 1
+            mensagens.AddRange(ComMensagens(cliques(i)))
+            ' The viewer runs on its own: wait for its line before the next click.
+            For espera As Integer = 1 To 50
+                If File.ReadAllLines(registro).Length > i Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
         Next
+        Dim caminhos = File.ReadAllLines(registro)
 
         Assert.Empty(mensagens)
         Assert.Equal({"quinaMax.chm", "quinaMax.chm", "quinaFiltro.chm", "quinaEstatistica.chm"}, caminhos.Select(AddressOf Path.GetFileName))
