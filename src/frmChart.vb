@@ -24,6 +24,7 @@ Public Class frmChart
     Dim arrNumVezesPerformance As New ArrayList
     Dim formLoading As Boolean
     Dim cliqueCmbPontos As Boolean
+    Dim arrLblEixos As New ArrayList
 
     ''' <summary>
     ''' Builds 60 labels, 01 to 60, in 3 rows of 20, sized from the hidden lblM. Label 01 starts
@@ -319,6 +320,7 @@ Public Class frmChart
                 lblNumVezes.BringToFront()
 
                 pnlOrdenada.Controls.Add(lblNumVezes)
+                arrLblEixos.Add(lblNumVezes)
             End If
         Next
 
@@ -338,10 +340,22 @@ Public Class frmChart
 
         DesenharBarraModelo(arrSeqSorteio, numPontos)
 
-        ' Clone windows are computed from arrNumModelo but highlighted with numPontos.
-        ' btnPadrao_Click stores the combo value into arrNumModelo first, so the two agree when
-        ' clones are requested.
-        DesenharClones(arrSeqSorteio, arrNumVezes, dezena, numPontos)
+        ' Clone windows are computed and highlighted with the stored arrNumModelo size, which can
+        ' differ from the combo's numPontos.
+        DesenharClones(arrSeqSorteio, arrNumVezes, dezena, arrNumModelo(dezenaDezena - 1))
+
+        myPen.Dispose()
+        myPenGrade.Dispose()
+        myPenEixoZ.Dispose()
+        myPenReta.Dispose()
+        myPenGradeSaida.Dispose()
+        myPenGradeSejaCalota.Dispose()
+        myBrush.Dispose()
+        myBrushLastPoint.Dispose()
+        myBrushGradeSaida.Dispose()
+        myBrushSejaCalota.Dispose()
+        myBrushSelected.Dispose()
+        myBrushModelo.Dispose()
 
     End Sub
     ''' <summary>
@@ -1171,6 +1185,7 @@ Public Class frmChart
         Dim soma4, soma5, soma6, somaTotal As Integer
         Dim strDezena As String
         Dim soma4total, soma5total, soma6total As Integer
+        Dim strDezenaAtual As String = dezenaSelecionada
         ' ESTE LOOP DEVE OBTER O PADRÃO (modelo)-CLONES (soma4,soma5,soma6) PARA CADA DEZENA
         refinar = cmbRefinar.Text
         refinar = refinar / 100
@@ -1218,8 +1233,9 @@ Public Class frmChart
 
             DistanciaPontoRetaMediana(arrSeqPerformance, arrNumVezesPerformance, strDezena)
         Next dex
-        ' After the loop, dezenaSelecionada and the performance lists hold number 60, not the
-        ' number on screen.
+        dezenaSelecionada = strDezenaAtual
+        ' After the loop, the performance lists hold number 60, not the number on screen;
+        ' dezenaSelecionada is set back to the number that was selected.
         My.Forms.frmPrognosticoNew.Show()
     End Sub
 
@@ -1359,6 +1375,9 @@ Public Class frmChart
 
         'draw in picPerformance as the sampled bitmap image container 
         picPerformance.Image = bmp
+        If g IsNot Nothing Then
+            g.Dispose()
+        End If
         g = Graphics.FromImage(bmp)
         g.Clear(Color.White)
 
@@ -1371,6 +1390,11 @@ Public Class frmChart
         Dim myPenGrade As New Pen(Color.LightGray, 1)
         Dim myPenReta As New Pen(Color.Red, 1)
         Dim j, barrX, xImage As Integer
+
+        For Each lblAntigo As Label In arrLblEixos
+            lblAntigo.Dispose()
+        Next
+        arrLblEixos.Clear()
 
         j = picPerformance.Height
         For barrX = 0 To arrResultado.Length Step 10
@@ -1393,6 +1417,7 @@ Public Class frmChart
                 lblNumSorteio.BringToFront()
 
                 pnlAbcissa.Controls.Add(lblNumSorteio)
+                arrLblEixos.Add(lblNumSorteio)
             Else
                 g.DrawLines(myPenGrade, arrXY1)
 
@@ -1412,6 +1437,8 @@ Public Class frmChart
         Dim arrXY3 = p2
         ' This gray line at arrResultado.Length + 1 marks the projected column.
         g.DrawLines(myPenGrade, arrXY3)
+        myPenGrade.Dispose()
+        myPenReta.Dispose()
 
     End Sub
     ''' <summary>
@@ -1437,6 +1464,8 @@ Public Class frmChart
 
             End If
         Next
+        myBrush.Dispose()
+        myBrushLastPoint.Dispose()
     End Sub
     ''' <summary>
     ''' Draws the regression line from its x-intercept to the last draw at x = arrResultado.Length.
@@ -1465,6 +1494,7 @@ Public Class frmChart
         coordYA = xScale * coordXA + yoScale
         coordYA = picPerformance.ClientSize.Height - coordYA
         g.DrawLine(myPenEixoZ1, coordX, coordY, coordXA, coordYA)
+        myPenEixoZ1.Dispose()
     End Sub
     ''' <summary>
     ''' Violet band over the model, from appearance Count - numPontos + 1 to the projected column,
@@ -1495,6 +1525,9 @@ Public Class frmChart
         str.Text = "MODELO"
         str.Text = String.Join(Environment.NewLine, Array.ConvertAll(str.Text.ToCharArray(), Function(z As Char) z.ToString))
         g.DrawString(str.Text, fonte, myBrushStr, eixoY, 100)
+        myBrushModelo.Dispose()
+        fonte.Dispose()
+        myBrushStr.Dispose()
 
     End Sub
     ''' <summary>
@@ -1607,6 +1640,11 @@ Public Class frmChart
             lblEncontrados.Text = count
         End If
 
+        myBrushSejaCalota.Dispose()
+        myBrushSelected.Dispose()
+        myBrushDistMedia.Dispose()
+        myBrushStr.Dispose()
+        fonte.Dispose()
     End Sub
     ''' <summary>
     ''' btnPosHscroll has been off-screen since Load; whenever it gets focus, the chart scrolls back
