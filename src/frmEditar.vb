@@ -71,7 +71,7 @@ Public Class frmEditar
             m = 0
             'Exemplo: SORTEIO == > 001
             For m = 0 To 3
-                strSeq = Trim(strSteg.Substring(m, 1))
+                strSeq = Trim(Mid(strSteg, m + 1, 1))
                 If strSeq = "" Then
                     Exit For
                 Else
@@ -80,6 +80,7 @@ Public Class frmEditar
             Next
             'Exemplo: SORTEIO == > 01
 
+            If Len(strSteg) < m + 26 Then Continue For
             'Recupera as dezenas do sorteio.
             strDezena = Trim(strSteg.Substring(m + 1, 15))
             'REVALIDA AS DEZENAS, ORDENANDO E CORRIGINDO SE PRECISAR. EX: 5 - 10 - 1 - 25 - 80, passa a ficar assim: 01 - 05 - 10 - 25 - 80
@@ -129,7 +130,7 @@ Public Class frmEditar
             'Recupera as dezenas do sorteio.
             strDezena = Trim(strSteg.Substring(m + 1, 18))
             'REVALIDA AS DEZENAS, ORDENANDO E CORRIGINDO SE PRECISAR. EX: 5 - 10 - 1 - 25 - 80, passa a ficar assim: 01 - 05 - 10 - 25 - 80
-            strDezena = ValidaOrdenaDezenas(strDezena)
+            strDezena = ValidaOrdenaDezenas_MEGA(strDezena)
             If strDezena = "erro" Then Return
 
             'Recuperar a data do sorteio
@@ -367,6 +368,7 @@ Public Class frmEditar
             Return
         End If
 
+        novoSorteio = False
         Dim currentRowIndex As Integer = dgvResultado.CurrentRow.Index
         indexGridResultado = dgvResultado.CurrentRow.Index
 
@@ -410,6 +412,7 @@ Public Class frmEditar
                 Return
             End If
             'CONVERTE PARA DATE
+            txtDia.Text = Format(diaSorteio, "dd/MM/yyyy")
         Catch exc As Exception
             MsgBox("Data inválida. Formato válido: dd/mm/aaaa", MsgBoxStyle.Information, "Erro...")
             txtDia.Focus()
