@@ -281,28 +281,33 @@ ByVal tres As String, ByVal quatro As String)
 
         Dim ii As Integer
         Dim card As String
-        For ii = 0 To arrCard.Count - 1
-            card = arrCard.Item(ii)
-            ' Cards are read as fixed two-character slots at offsets 0 to 10. Each card must be
-            ' exactly twelve zero-padded characters, such as "010203040506".
-            intConfV01 = card.Substring(0, 2)
-            intConfV02 = card.Substring(2, 2)
-            intConfV03 = card.Substring(4, 2)
-            intConfV04 = card.Substring(6, 2)
-            intConfV01T = card.Substring(8, 2)
-            intMatch = 0
-            intConfV01Q = card.Substring(10, 2)
-            MatchSena(intConfV01, intConfV02, intConfV03, intConfV04, intConfV01T, intConfV01Q)
-            ' The progress thread reads this index. Its bar Maximum is Count - 1, so the last
-            ' index fills the bar.
-            intCountCardTemp = ii
-            ' fimBar is checked once per card, so a stop request takes effect only after the
-            ' current MatchSena call returns.
-            If fimBar Then
-                barThreadR.Abort()
-                Exit Sub
-            End If
-        Next
+        Try
+            For ii = 0 To arrCard.Count - 1
+                card = arrCard.Item(ii)
+                ' Cards are read as fixed two-character slots at offsets 0 to 10. Each card must be
+                ' exactly twelve zero-padded characters, such as "010203040506".
+                intConfV01 = card.Substring(0, 2)
+                intConfV02 = card.Substring(2, 2)
+                intConfV03 = card.Substring(4, 2)
+                intConfV04 = card.Substring(6, 2)
+                intConfV01T = card.Substring(8, 2)
+                intMatch = 0
+                intConfV01Q = card.Substring(10, 2)
+                MatchSena(intConfV01, intConfV02, intConfV03, intConfV04, intConfV01T, intConfV01Q)
+                ' The progress thread reads this index. Its bar Maximum is Count - 1, so the last
+                ' index fills the bar.
+                intCountCardTemp = ii
+                ' fimBar is checked once per card, so a stop request takes effect only after the
+                ' current MatchSena call returns.
+                If fimBar Then
+                    barThreadR.Abort()
+                    Exit Sub
+                End If
+            Next
+        Catch ex As Exception
+            barThreadR.Abort()
+            Throw
+        End Try
 
         lblQuadra.Text = intQuadra
         lblQuina.Text = intQuina
@@ -323,31 +328,32 @@ ByVal tres As String, ByVal quatro As String)
     End Sub
 
     Private Sub btnPreviewList_Click(sender As Object, e As EventArgs)
-        Dim fpPrint As New frmPrint
+        Using fpPrint As New frmPrint
 
-        fpPrint.PrintDialog1.PrinterSettings = fpPrint.PrintDocumentList.PrinterSettings
-        Dim resultPrintDialog As DialogResult
-        resultPrintDialog = fpPrint.PrintDialog1.ShowDialog()
-        If resultPrintDialog = Windows.Forms.DialogResult.Cancel Then
-            Exit Sub
-        End If
+            fpPrint.PrintDialog1.PrinterSettings = fpPrint.PrintDocumentList.PrinterSettings
+            Dim resultPrintDialog As DialogResult
+            resultPrintDialog = fpPrint.PrintDialog1.ShowDialog()
+            If resultPrintDialog = Windows.Forms.DialogResult.Cancel Then
+                Exit Sub
+            End If
 
-        ' The printer is chosen before the page setup. Cancelling either dialog leaves the preview
-        ' unopened.
-        fpPrint.PrintDocumentList.PrinterSettings = fpPrint.PrintDialog1.PrinterSettings
+            ' The printer is chosen before the page setup. Cancelling either dialog leaves the preview
+            ' unopened.
+            fpPrint.PrintDocumentList.PrinterSettings = fpPrint.PrintDialog1.PrinterSettings
 
-        ' Allows the user to choose the page orientation, 
-        ' and margins. 
-        fpPrint.PageSetupDialog1.PageSettings = fpPrint.PrintDocumentList.DefaultPageSettings
-        resultPrintDialog = fpPrint.PageSetupDialog1.ShowDialog()
-        If resultPrintDialog = System.Windows.Forms.DialogResult.Cancel Then
-            Exit Sub
-        End If
-        fpPrint.PrintDocumentList.DefaultPageSettings = fpPrint.PageSetupDialog1.PageSettings
+            ' Allows the user to choose the page orientation, 
+            ' and margins. 
+            fpPrint.PageSetupDialog1.PageSettings = fpPrint.PrintDocumentList.DefaultPageSettings
+            resultPrintDialog = fpPrint.PageSetupDialog1.ShowDialog()
+            If resultPrintDialog = System.Windows.Forms.DialogResult.Cancel Then
+                Exit Sub
+            End If
+            fpPrint.PrintDocumentList.DefaultPageSettings = fpPrint.PageSetupDialog1.PageSettings
 
-        ConfigurarCabecalho()
-        fpPrint.PrintPreviewDialogMega.Document = fpPrint.PrintDocumentList
-        fpPrint.PrintPreviewDialogMega.ShowDialog()
+            ConfigurarCabecalho()
+            fpPrint.PrintPreviewDialogMega.Document = fpPrint.PrintDocumentList
+            fpPrint.PrintPreviewDialogMega.ShowDialog()
+        End Using
     End Sub
 
     Private Sub btnCompararUmJogo_Click(sender As System.Object, e As System.EventArgs) Handles btnCompararUmJogo.Click
@@ -366,8 +372,8 @@ ByVal tres As String, ByVal quatro As String)
                 MsgBox("Preencha as seis dezenas.", MsgBoxStyle.Information, "Dezenas insuficientes...")
                 Exit Sub
             End If
-            ' CInt throws on non-numeric text. Only blank boxes are caught beforehand.
-            intConfV01tst = CInt(TextBoxAtivo.Text)
+            ' Non-numeric text reads as 0, so the range check below rejects it.
+            If Not Integer.TryParse(TextBoxAtivo.Text, intConfV01tst) Then intConfV01tst = 0
             If intConfV01tst < 1 Or intConfV01tst > 60 Then
                 MsgBox("Valores digitados devem ser menores que 60.", _
                         MsgBoxStyle.Information, "Valores indevidos...")
