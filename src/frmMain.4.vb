@@ -40,8 +40,8 @@ Partial Public Class frmMain
         'Pegando o Resultado do Sorteio.
         Dim arquivoResultado As FileInfo
 
-        ' CurDir is the process working directory, which need not be the program folder.
-        strResultado = CurDir()
+        ' The file is looked up in the program folder, not in the process working directory.
+        strResultado = System.Windows.Forms.Application.StartupPath
         strResultado = strResultado & "\MegaResultado.txt"
 
         arquivoResultado = New FileInfo(strResultado)
@@ -59,12 +59,12 @@ Partial Public Class frmMain
         rtfResultado.LoadFile(strResultado, RichTextBoxStreamType.PlainText)
         arrResultado = rtfResultado.Lines
 
-        ' intPosicao is the last index, so the check below requires at least 501 lines, blank ones
+        ' intPosicao is the last index, so the check below requires at least 500 lines, blank ones
         ' included.
         intPosicao = arrResultado.Length - 1
 
         'Arquivo de Resultado deve ter no mínimo 500 concursos gravados.
-        If intPosicao < 500 Then
+        If intPosicao < 499 Then
             MsgBox("Arquivo de resultados da MegaSena -MegaResultado.txt- danificado ou inexistente na pasta de instalação do programa. Obtenha outro atualizado e copie para a pasta. ", MsgBoxStyle.Critical, "Problemas no arquivo de resultados...")
             SequencialDoUltimoSorteio = "0"
             Exit Function
@@ -557,7 +557,7 @@ Partial Public Class frmMain
                     intQtd = 6
                 End If
                 ' Each pass compares the first quina with at most the next five, since intQtd is
-                ' capped at 6. Only a pair sharing exactly four numbers is joined; 0 to 3 shared
+                ' capped at 6. Only a pair sharing exactly four numbers is joined; 0 to 3 or 5 shared
                 ' numbers send the first quina to CompletarQuina instead.
                 For intContadorLoop = 1 To intQtd - 1
 
@@ -572,6 +572,8 @@ Partial Public Class frmMain
                         Case 2
                             boolExisteDezena = True
                         Case 3
+                            boolExisteDezena = True
+                        Case 5
                             boolExisteDezena = True
                         Case 4
                             'junta as duas quinas formando uma sena.
