@@ -68,12 +68,16 @@ Partial Public Class frmMain
 		strLeitura = fs.ReadLine
 		fs.Close()
 
+		If strLeitura Is Nothing OrElse strLeitura.Length < 8 Then
+			Exit Sub
+		End If
+
 		' The first 8 characters of the first line are skipped. The rest is split into
-		' two-character numbers, so "xxxxxxxx051223" gives "05", "12", "23". The line must be at
-		' least 8 characters long and the remainder of even length.
+		' two-character numbers, so "xxxxxxxx051223" gives "05", "12", "23". A line shorter than
+		' 8 characters is ignored, and a trailing single character is dropped.
 		strValoresPrognostico = strLeitura.Substring(8, strLeitura.Length - 8)
 
-		For a = 0 To strValoresPrognostico.Length - 1 Step 2
+		For a = 0 To strValoresPrognostico.Length - 2 Step 2
 			Dim tempNum As String = strValoresPrognostico.Substring(a, 2)
 			arrNumFromPrognostico.Add(tempNum)
 		Next
