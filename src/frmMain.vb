@@ -197,6 +197,7 @@ Partial Public Class frmMain
 
             'atribui valor em arrNum
             arrNumFromPrognostico.Clear()
+            intTN = arrNum.Count
 
             ' Copy of the marked cell labels as strings, taken before arrNumFromPrognostico is
             ' cleared.
@@ -234,6 +235,7 @@ Partial Public Class frmMain
                 End Select
 
                 Dim itx As Integer
+                arrNum.Clear()
                 For itx = 0 To lstTemp.Count - 1
                     strItem = Convert.ToString(lstTemp.Item(itx))
 
