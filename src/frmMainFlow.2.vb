@@ -121,6 +121,7 @@ Partial Public Class frmMainFlow
         Next
 
         arrNumFromPrognostico.Clear()
+        intTN = arrNum.Count
 
         Dim arrNumTest As New ArrayList
 
@@ -163,6 +164,8 @@ Partial Public Class frmMainFlow
                     rdDuasDuas.Checked = True
 
             End Select
+
+            arrNum.Clear()
 
             For arrCardZ = 0 To arrNumTest.Count - 1
                 Dim arrCardVezGeral As String = Convert.ToString(arrNumTest.Item(arrCardZ))
