@@ -109,7 +109,7 @@ Partial Public Class frmMainFlow
         ' reopens the dialog until the range fits or the user cancels.
         Do While intOK = 5
 
-            objPrint.PrintDialog1.PrinterSettings = objPrint.PrintDocumentVolanteMega.PrinterSettings
+            objPrint.PrintDialog1.PrinterSettings = objPrint.PrintDocumentVolanteQuina.PrinterSettings
             Select Case objPrint.PrintDialog1.ShowDialog
                 Case DialogResult.Cancel
                     'Usuário clicou em Cancelar
@@ -120,7 +120,7 @@ Partial Public Class frmMainFlow
             End Select
 
             'Passar parâmetros ppa PrinterSettings
-            objPrint.PrintDocumentVolanteMega.PrinterSettings = objPrint.PrintDialog1.PrinterSettings
+            objPrint.PrintDocumentVolanteQuina.PrinterSettings = objPrint.PrintDialog1.PrinterSettings
 
             'Ajustar itens a imprimir
             If arrCard.Count Mod 12 = 0 Then
@@ -131,7 +131,7 @@ Partial Public Class frmMainFlow
             End If
 
             'validações do intervalo ((s)
-            If objPrint.PrintDocumentVolanteMega.PrinterSettings.FromPage > intMaior Or objPrint.PrintDocumentVolanteMega.PrinterSettings.ToPage > intMaior Then
+            If objPrint.PrintDocumentVolanteQuina.PrinterSettings.FromPage > intMaior Or objPrint.PrintDocumentVolanteQuina.PrinterSettings.ToPage > intMaior Then
                 'Cabe,mas precisa alterar
                 MsgBox("Corrija Intervalo de impressão. No máximo " & intMaior & " páginas.", MsgBoxStyle.Information, "Página não existe...")
             Else
@@ -143,7 +143,7 @@ Partial Public Class frmMainFlow
             Exit Sub
         End If
 
-        objPrint.PrintDocumentVolanteMega.DefaultPageSettings = objPrint.PageSetupDialog1.PageSettings
+        objPrint.PrintDocumentVolanteQuina.DefaultPageSettings = objPrint.PageSetupDialog1.PageSettings
         Try
             objPrint.PrintDocumentVolanteQuina.Print()
         Catch ex As Exception
@@ -623,6 +623,8 @@ Partial Public Class frmMainFlow
             strTotal = String.Empty
         End Try
 
+        idxTXT.Close()
+
         '%% Processando as linhas lidas
 
         intcontando = strLS.Length
@@ -653,7 +655,7 @@ Partial Public Class frmMainFlow
 
             ' The digits after the prefix are read in pairs, so an even count is expected. For
             ' example, "quina010203" loads "01", "02" and "03".
-            For intCounter = 0 To strDezenas.Length - 1 Step 2
+            For intCounter = 0 To strDezenas.Length - 2 Step 2
                 strTemp = strDezenas.Substring(intCounter, 2)
                 arrNumFromPrognostico.Add(strTemp)
             Next
@@ -677,7 +679,7 @@ Partial Public Class frmMainFlow
                 Dim strCollecao As String
                 Dim intDimensao As Integer
                 'Popular a coleção com as dezenas
-                For intCounter = 0 To strTotal.Length - 1 Step 2
+                For intCounter = 0 To strTotal.Length - 2 Step 2
                     strCollecao = strTotal.Substring(intCounter, 2)
                     arrCollecao.Add(strCollecao)
                 Next
