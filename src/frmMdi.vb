@@ -22,6 +22,13 @@ Public Class frmMdi
         'context by passing it a bitmap object below.
         Dim gr As Graphics = Graphics.FromImage(bm)
         frmMega1.ShowDialog()
+        gr.Dispose()
+        frmMega1.Dispose()
+        bm.Dispose()
+        br.Dispose()
+        blackPen.Dispose()
+        frontPen.Dispose()
+        BackPen.Dispose()
 
     End Sub
 
@@ -191,6 +198,7 @@ Public Class frmMdi
         ' The lists above are filled before frmMega is created and shown.
         frmMega1 = New frmMega
         frmMega1.ShowDialog()
+        frmMega1.Dispose()
     End Sub
 
     Private Sub btnEstatistica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEstatistica.Click
