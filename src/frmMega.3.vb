@@ -193,7 +193,7 @@ Partial Public Class frmMega
                 RetMsg = MsgBox("Preencha as seis dezenas.", 0 + 64 + 0, "Dezenas insuficientes...")
                 Exit Sub
             End If
-            If CInt(ptxt.Text) < 1 Or CInt(ptxt.Text) > 60 Then
+            If Not IsNumeric(ptxt.Text) OrElse CInt(ptxt.Text) < 1 OrElse CInt(ptxt.Text) > 60 Then
                 RetMsg = MsgBox("Valores digitados devem ser menores que 60.", 0 + 64 + 0, "Valores indevidos...")
                 ptxt.SelectAll()
                 ptxt.Focus()
