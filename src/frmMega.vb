@@ -64,6 +64,7 @@ Partial Public Class frmMega
                             Exit For
                         End If
                     Next ii
+                    intTN = arrNum.Count
                     lblNum.Text = Format(arrNumFromPrognostico.Count, "0#")
                 End If
                 pnlN.Controls.Add(txt)
@@ -96,6 +97,7 @@ Partial Public Class frmMega
                 Case "4" : rdDuasDuas.Checked = True
                 Case Else
             End Select
+            arrNum.Clear()
             For ii = 0 To arrY.Count - 1
                 xx = Convert.ToString(arrY(ii))
                 arrNum.Add(xx)
