@@ -254,6 +254,7 @@ Public Class frmPrognosticoNew
         For Each clControl As Object In pnlN.controls
             If clControl.GetType().Equals(lblPrognos.GetType()) Then
                 lblPrognos = DirectCast(clControl, Label)
+                intNLbl = arrLstAME.Contains(CInt(lblPrognos.Text))
                 If intNLbl Then 'Seleciona
                     lblPrognos.BackColor = Color.Black
                     lblPrognos.ForeColor = Color.White
@@ -385,7 +386,7 @@ Public Class frmPrognosticoNew
             arrDezenas.SetValue(intLoop3 + 1, intLoop3)
         Next
         ' This sorts by descending score, with the dezenas carried along. Array.Sort is not
-        ' stable, so dezenas whose rounded scores are equal may come out in any order.
+        ' stable, so dezenas whose scores are equal may come out in any order.
         Array.Sort(arrDezDistaSort, arrDezenas, ReverseComparer)
 
         Dim intNumeroMaxNum As Integer = quantasDezenas
@@ -528,14 +529,13 @@ Public Class frmPrognosticoNew
         Implements System.Collections.IComparer
 
         ''' <summary>
-        ''' CInt rounds to the nearest integer, with halves going to the even number, so Single
-        ''' scores are compared after rounding. For example, 42.4 and 41.6 both become 42 and tie,
-        ''' and 42.5 becomes 42 while 43.5 becomes 44.
+        ''' Values are compared as Double, so Single scores keep their fractional part. For
+        ''' example, 42.4 ranks above 41.6.
         ''' </summary>
         Public Function Compare(ByVal x As Object, ByVal y As Object) _
         As Integer Implements System.Collections.IComparer.Compare
             ' Compare y and x in reverse order.
-            Return CInt(y).CompareTo(CInt(x))
+            Return CDbl(y).CompareTo(CDbl(x))
         End Function
     End Class
 End Class
