@@ -5,7 +5,7 @@ Public Class frmValorAposta
     ''' <summary>
     ''' This default is written when the file is missing or unreadable.
     ''' </summary>
-    Private strValores As String = "0,75-3,00-7,50"
+    Private strValores As String = "0,75-4,50-15,75-42,00-94,50-189,00-346,50-594,00-965,25-1.501,50-2.252,25"
     Private valorAnterior As Single
 
     Private Sub frmValorAposta_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -103,10 +103,10 @@ Public Class frmValorAposta
 
                 e.Handled = True
             Case Chr(13) ' the return was pressed
-                If CType(sender, TextBox).Name.Equals("txt15") Then
+                If CType(sender, TextBox).Name.Equals("txt5") Then
                     txt6.Focus()
                     e.Handled = True
-                ElseIf CType(sender, TextBox).Name.Equals("txt16") Then
+                ElseIf CType(sender, TextBox).Name.Equals("txt6") Then
                     txt7.Focus()
                     e.Handled = True
                 End If
@@ -163,7 +163,7 @@ Public Class frmValorAposta
                         strValores = arquivoValores.ReadLine()
                         arrValores = Split(strValores, "-", , CompareMethod.Binary)
 
-                        If arrValores.Length = 4 Then
+                        If arrValores.Length = 11 Then
                             ' Me. is required because the local strValores hides the field inside
                             ' this block.
                             Me.strValores = strValores
@@ -261,17 +261,23 @@ Public Class frmValorAposta
 
             ' FileMode.Create overwrites the previous file with a single line holding all 11
             ' values.
-            Dim fsArquivo As IO.FileStream = New IO.FileStream(dirAppPath, FileMode.Create, FileAccess.Write)
-            Dim writer As StreamWriter = New StreamWriter(fsArquivo)
+            Dim fsArquivo As IO.FileStream = Nothing
+            Dim writer As StreamWriter = Nothing
 
             Try
+                fsArquivo = New IO.FileStream(dirAppPath, FileMode.Create, FileAccess.Write)
+                writer = New StreamWriter(fsArquivo)
                 writer.WriteLine(strValores) 'registro único -valores
             Catch ex As Exception
                 MsgBox("Valores das apostas da Quina não foram atualizados! O sistema retornou: " & ex.Message, MsgBoxStyle.Information, "Erro...")
                 Return
             Finally
                 'Fecha o StreamWriter.
-                writer.Close()
+                If writer IsNot Nothing Then
+                    writer.Close()
+                ElseIf fsArquivo IsNot Nothing Then
+                    fsArquivo.Close()
+                End If
             End Try
 
             ' The shared array is rebuilt from the same string that was written, so it matches the
