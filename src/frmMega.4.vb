@@ -21,9 +21,8 @@ Partial Public Class frmMega
         Dim fiSequencial As FileInfo
         Dim rdNumero As Boolean
 
-        ' Looked up by the fixed name MegaResultado.txt in the current working directory returned
-        ' by CurDir.
-        strFileMegaResultado = CurDir()
+        ' Looked up by the fixed name MegaResultado.txt in the program folder.
+        strFileMegaResultado = Application.StartupPath
         strFileMegaResultado = strFileMegaResultado & "\MegaResultado.txt"
 
         fiSequencial = New FileInfo(strFileMegaResultado)
@@ -45,9 +44,9 @@ Partial Public Class frmMega
         arrResultado = rtfResultado.Lines
 
         intNum = arrResultado.Length - 1
-        ' intNum is the last index, so a file with fewer than 501 lines is treated as damaged and
+        ' intNum is the last index, so a file with fewer than 500 lines is treated as damaged and
         ' "0" is returned.
-        If intNum < 500 Then
+        If intNum < 499 Then
             MsgBox("Arquivo de resultados da MegaSena -MegaResultado.txt- danificado " & _
                    "ou inexistente na pasta de instalação do programa. " & _
                    "Obtenha outro atualizado e copie para a pasta. ", MsgBoxStyle.Critical, _
@@ -638,6 +637,8 @@ Partial Public Class frmMega
                             blnJoinQ = True
                         Case 3
                             blnJoinQ = True
+                        Case 5
+                            blnJoinQ = True
 
                         Case 4
                             ' Two quinas sharing four dezenas hold six distinct dezenas. For
@@ -657,7 +658,7 @@ Partial Public Class frmMega
             End If
 
             ' Card 0 is completed alone with a random chosen dezena when it is the only card, or
-            ' when a compared card shared 0 to 3 dezenas and no join followed.
+            ' when a compared card shared 0 to 3 or 5 dezenas and no join followed.
             If blnJoinQ = True Then
                 blnJoinQ = False
                 strSenaAux = CompletarQuina(strPriQuina)
