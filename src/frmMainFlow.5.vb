@@ -27,8 +27,8 @@ Partial Public Class frmMainFlow
                 MsgBox("Preencha as seis dezenas.", MsgBoxStyle.Information, "Dezenas insuficientes...")
                 Exit Sub
             End If
-            ' Text that is not numeric makes CInt throw here; nothing in this handler catches it.
-            rtn = CInt(txtbx.Text)
+            ' Non-numeric text reads as 0, so the range check below rejects it.
+            If Not Integer.TryParse(txtbx.Text, rtn) Then rtn = 0
             If (rtn < 1) Or (rtn > 60) Then
                 MsgBox("Valores digitados devem ser menores que 60.", MsgBoxStyle.Information, "Valores indevidos...")
                 txtbx.SelectAll()
@@ -387,8 +387,8 @@ Partial Public Class frmMainFlow
     ''' treat "0" as no data.
     ''' </summary>
     Private Function SequencialDoUltimoSorteio() As String
-        ' The path is built from the current directory, which may differ from the program folder.
-        Dim strPath As String = CurDir()
+        ' The file is looked up in the program folder.
+        Dim strPath As String = Application.StartupPath
         strPath = strPath & "\MegaResultado.txt"
 
         Dim fi As New System.IO.FileInfo(strPath)
@@ -410,8 +410,8 @@ Partial Public Class frmMainFlow
 
         Dim Sorteio As String
 
-        ' A file with fewer than 501 lines is rejected as damaged.
-        If J < 500 Then
+        ' A file with fewer than 500 lines is rejected as damaged.
+        If J < 499 Then
             MsgBox("Arquivo de resultados da MegaSena -MegaResultado.txt- danificado " & _
                    "ou inexistente na pasta de instalação do programa. Obtenha outro atualizado e copie para a pasta. ", _
                    MsgBoxStyle.Critical, "Problemas no arquivo de resultados...")
