@@ -118,11 +118,11 @@ Public Class frmQuinaFechada
 
                 For X As Integer = 1 To quinaTotal - 1
                     Dim strComparar As String = arrQuinaFechada(X)
-                    ' Case 0 to 3 only marks that no partner was found yet, and a later 4 in the
-                    ' same pass clears fimLoop. If no compared quina shares four numbers, the head
-                    ' is completed on its own below.
+                    ' Case 0 to 3, or 5 for the same quina twice, only marks that no partner was found
+                    ' yet, and a later 4 in the same pass clears fimLoop. If no compared quina shares
+                    ' four numbers, the head is completed on its own below.
                     Select Case CompararDezenas(strRecebida, strComparar)
-                        Case 0, 1, 2, 3
+                        Case 0, 1, 2, 3, 5
                             fimLoop = True
                         Case 4 'comparou duas quinas com apenas uma dezena diferente e fez a junção
                             Dim joinDozeDezenas As String = JoinQuinaToSena(strRecebida, strComparar)
