@@ -87,6 +87,40 @@ Public Class EditarResultadosTests
     End Sub
 
     <Fact>
+    Sub DataDigitadaSemZerosGravaComoDdMmAaaa()
+        Dim f = AbrirJanelaPrincipal()
+
+        Dim textos = NaEdicao(f, Sub(ed)
+                                     ed.btnNovo.PerformClick()
+                                     ed.txtDia.Text = "5 /1 /2019"
+                                     Digitar(ed, "80", "7", "45", "02", "33")
+                                     ed.btnSalvar.PerformClick()
+                                 End Sub)
+
+        Assert.Empty(textos)
+        Assert.EndsWith(vbLf & "3006 02 07 33 45 80 05/01/2019", File.ReadAllText(arquivo))
+        Assert.Equal("05/01/2019", CStr(f.dgvResultado.Rows(3005).Cells(1).Value))
+    End Sub
+
+    <Fact>
+    Sub SorteioEscolhidoNaGradeDepoisDeNovoNaoSeRepete()
+        Dim f = AbrirJanelaPrincipal()
+        Dim antes = File.ReadAllText(arquivo)
+
+        Dim textos = NaEdicao(f, Sub(ed)
+                                     ed.btnNovo.PerformClick()
+                                     ed.dgvResultado.CurrentCell = ed.dgvResultado.Rows(10).Cells(0)
+                                     ed.txt1.Text = "80"
+                                     ed.btnSalvar.PerformClick()
+                                 End Sub)
+
+        Assert.Single(textos)
+        Assert.StartsWith("Apenas disponível a INCLUSÃO DE NOVOS sorteios.", textos(0))
+        Assert.Equal(antes, File.ReadAllText(arquivo))
+        Assert.Equal(3005, f.dgvResultado.Rows.Count)
+    End Sub
+
+    <Fact>
     Sub AtualizarRecarregaAGradeUmaVez()
         Dim f = AbrirJanelaPrincipal()
         f.tstAtualizar.PerformClick()
