@@ -336,7 +336,7 @@ Partial Public Class frmMain
             ' Fields are split on "-". The last character closes the final field even without a
             ' trailing "-". Field 0 holds the numbers, field 1 the prognostic and field 2 the
             ' criterion.
-            For x = 8 To strLinha.Length - 1 'pula a palavra "MEGASENA:"
+            For x = 8 To strLinha.Length - 1 'pula a palavra "megasena"
 
                 strChar = strLinha.Substring(x, 1)
                 If strChar <> "-" Then
