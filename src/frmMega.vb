@@ -64,7 +64,6 @@ Partial Public Class frmMega
                             Exit For
                         End If
                     Next ii
-                    intTN = arrNum.Count
                     lblNum.Text = Format(arrNumFromPrognostico.Count, "0#")
                 End If
                 pnlN.Controls.Add(txt)
@@ -73,6 +72,7 @@ Partial Public Class frmMega
         Next cc
         ' Cleared so a later load of this form does not reapply the same preset.
         arrNumFromPrognostico.Clear()
+        intTN = arrNum.Count
 
         'from carroes salvos
         Dim arrY As ArrayList
