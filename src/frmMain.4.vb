@@ -41,7 +41,7 @@ Partial Public Class frmMain
         Dim arquivoResultado As FileInfo
 
         ' The file is looked up in the program folder, not in the process working directory.
-        strResultado = System.Windows.Forms.Application.StartupPath
+        strResultado = Application.StartupPath
         strResultado = strResultado & "\MegaResultado.txt"
 
         arquivoResultado = New FileInfo(strResultado)
