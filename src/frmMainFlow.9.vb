@@ -149,7 +149,7 @@ Partial Public Class frmMainFlow
             For j As Integer = 0 To arrNotJoin.Count - 1
                 dezNot = arrNotJoin(j).ToString
                 novaDez = GetUmaDezenaDiferente(stringTotal, dezNot)
-                If novaDez.Length = 0 Then
+                If novaDez.Length = 0 AndAlso Not arrPosicoesDeletar.Contains(j) Then
                     arrPosicoesDeletar.Add(j)
                 Else
                 End If
