@@ -518,10 +518,9 @@ Partial Public Class frmMain
         Dim arrTesteAcerto As New ArrayList()
 
         arrTesteQuinas.Clear()
-        ' arrTesteQuinas becomes the same list as arrCard, not a copy. Every RemoveAt on arrCard
-        ' below also shrinks arrTesteQuinas, and the loop ends only because of that shared
-        ' reference.
-        arrTesteQuinas = arrCard
+        ' arrTesteQuinas is a copy of arrCard, so the RemoveAt calls below leave the calculated
+        ' games in arrCard.
+        arrTesteQuinas.AddRange(arrCard)
 
         arrTesteAcerto.Clear()
 
@@ -579,7 +578,7 @@ Partial Public Class frmMain
                             'junta as duas quinas formando uma sena.
                             strJoin = JoinQuinaToSena(strDez, strTestaDez)
 
-                            'remove as duas quinas já utilizadas da lista arrCard.
+                            'remove as duas quinas já utilizadas da lista arrTesteQuinas.
 
                             strOrdenarSeis = OrdenarSeisDezenas(strJoin)
 
@@ -587,8 +586,8 @@ Partial Public Class frmMain
 
                             ' The later index is removed first. intContadorLoop is at least 1, so
                             ' the first quina is still at index 0 for the next RemoveAt.
-                            arrCard.RemoveAt(intContadorLoop)
-                            arrCard.RemoveAt(0)
+                            arrTesteQuinas.RemoveAt(intContadorLoop)
+                            arrTesteQuinas.RemoveAt(0)
 
                             boolExisteDezena = False
 
@@ -610,13 +609,13 @@ Partial Public Class frmMain
                     arrJoinSena.Add(strComp1)
                 End If
 
-                arrCard.RemoveAt(0)
+                arrTesteQuinas.RemoveAt(0)
             End If
 
             If arrTesteQuinas.Count = 0 Then
                 Exit Do
             Else
-                ' Cancelling here leaves arrJoinSena and arrCard partly processed and returns
+                ' Cancelling here leaves arrJoinSena partly processed and returns
                 ' before the steps below.
                 If fimBar = True Then
                     barThreadJoin.Abort()

@@ -582,9 +582,9 @@ Partial Public Class frmMega
         Dim strSenaAux As String
 
         arrCardQ.Clear()
-        ' arrCardQ now refers to the same list as arrCard, so every RemoveAt below also removes
-        ' cards from arrCard. The New ArrayList created above is discarded.
-        arrCardQ = arrCard
+        ' arrCardQ is a copy of arrCard, so the RemoveAt calls below leave the calculated games in
+        ' arrCard.
+        arrCardQ.AddRange(arrCard)
         arrNumQ.Clear()
         arrJoinSena.Clear()
 
